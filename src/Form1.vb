@@ -98,13 +98,11 @@ Public Class Form1
         'We used it above to identify exactly what caused an error in a comparison.
 
         Dim sb As New StringBuilder
-        Dim asciiCount As Short
+        Dim asciiCount As Integer
 
         sb.Append("differences:")
 
         If s1.Length > s2.Length Then
-            ' asciiCount is a Short, so a shorter line over 32767 characters raises an
-            ' OverflowException here.
             asciiCount = s2.Length
         Else
             asciiCount = s1.Length
