@@ -37,7 +37,7 @@ Public Class Form1
         '...although the output will probably end up looking lousy!
 
         Dim sbErrs As New StringBuilder
-        Dim reader1 As StreamReader, reader2 As StreamReader
+        Dim reader1 As StreamReader = Nothing, reader2 As StreamReader = Nothing
         Dim lineCounter As Integer
         Dim misMatchCount As Integer
         Dim line1 As String, line2 As String
@@ -58,37 +58,39 @@ Public Class Form1
         End If
 
         'Instantiate our variables.
-        reader1 = New StreamReader(tbBrowse1.Text)
-        reader2 = New StreamReader(tbBrowse2.Text)
-        lineCounter = 0
-        misMatchCount = 0
+        Try
+            reader1 = New StreamReader(tbBrowse1.Text)
+            reader2 = New StreamReader(tbBrowse2.Text)
+            lineCounter = 0
+            misMatchCount = 0
 
-        'Now, chug through the two text files we just opened.
-        'Note: if one file had more lines than another, this method just stops after the shortest file has been read.
-        Do While Not reader1.EndOfStream And Not reader2.EndOfStream
-            lineCounter += 1
-            line1 = reader1.ReadLine
-            line2 = reader2.ReadLine
+            'Now, chug through the two text files we just opened.
+            'Note: if one file had more lines than another, this method just stops after the shortest file has been read.
+            Do While Not reader1.EndOfStream And Not reader2.EndOfStream
+                lineCounter += 1
+                line1 = reader1.ReadLine
+                line2 = reader2.ReadLine
 
-            If line1 <> line2 Then
-                'We have a mis-match - show it.
-                misMatchCount += 1
-                sbErrs.Append("     Line Number: " & lineCounter & vbCrLf)
-                sbErrs.Append(line1 & vbCrLf)
-                sbErrs.Append(line2 & vbCrLf)
-                sbErrs.Append(lineComp(line1, line2) & vbCrLf) 'K, so this function provides additional detail.
-                sbErrs.Append("******" & vbCrLf)
-            End If
-        Loop
+                If line1 <> line2 Then
+                    'We have a mis-match - show it.
+                    misMatchCount += 1
+                    sbErrs.Append("     Line Number: " & lineCounter & vbCrLf)
+                    sbErrs.Append(line1 & vbCrLf)
+                    sbErrs.Append(line2 & vbCrLf)
+                    sbErrs.Append(lineComp(line1, line2) & vbCrLf) 'K, so this function provides additional detail.
+                    sbErrs.Append("******" & vbCrLf)
+                End If
+            Loop
 
-        'Lastly, display the totals.
-        sbErrs.Append(vbCrLf)
-        sbErrs.Append("Total mis-match count: " & misMatchCount)
+            'Lastly, display the totals.
+            sbErrs.Append(vbCrLf)
+            sbErrs.Append("Total mis-match count: " & misMatchCount)
 
-        tbOut.Text = sbErrs.ToString
-
-        reader1.Close()
-        reader2.Close()
+            tbOut.Text = sbErrs.ToString
+        Finally
+            If Not reader1 Is Nothing Then reader1.Close()
+            If Not reader2 Is Nothing Then reader2.Close()
+        End Try
 
     End Sub
 
