@@ -14,8 +14,6 @@ Public Class Form1
                 'Note: cheesy, but effective: grab the last character of its Name,
                 'and determine if it is a 1 or a 2.
                 Select Case sender.name.substring(7, 1)
-                    ' Relies on the button names: "bBrowse1".Substring(7, 1) is "1", so a renamed
-                    ' button whose eighth character is not 1 or 2 fills neither box.
                     Case 1
                         tbBrowse1.Text = ofd.FileName
                     Case 2
@@ -50,7 +48,6 @@ Public Class Form1
         If tbBrowse1.Text.Length = 0 Or tbBrowse2.Text.Length = 0 Then sbErrs.Append("You must select two files to compare!" & vbCrLf)
         If tbBrowse1.Text = tbBrowse2.Text Then sbErrs.Append("You may not compare a file to itself." & vbCrLf)
 
-        ' Any error exits before either file is opened.
         If sbErrs.ToString.Length > 0 Then
             'We found some errors above.  Display them and bail out!
             tbOut.Text = sbErrs.ToString
